@@ -14,13 +14,15 @@ Public Class Form1Tests
         Return f.Controls.Find(nome, True)(0)
     End Function
 
-    ' Clicks a File item and answers its save dialog with the path, or closes it when the path is Nothing.
-    Private Shared Sub Salva(f As Form1, voce As Integer, percorso As String)
+    ' Clicks a File item and answers its save dialog with a new file of the given ending, and returns
+    ' the file's lines; with no ending it closes the dialog and returns Nothing.
+    Private Shared Function Salva(f As Form1, voce As Integer, Optional estensione As String = Nothing) As String()
+        Dim percorso = System.IO.Path.Combine(System.IO.Path.GetTempPath(), Guid.NewGuid().ToString() & estensione)
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
                                t.Stop()
                                Dim dialogo = Application.OpenForms(Application.OpenForms.Count - 1)
-                               If percorso Is Nothing Then
+                               If estensione Is Nothing Then
                                    dialogo.Close()
                                Else
                                    dialogo.ActiveControl.Text = percorso
@@ -29,10 +31,10 @@ Public Class Form1Tests
                            End Sub
         t.Start()
         CType(f.MainMenuStrip.Items(0), ToolStripMenuItem).DropDownItems(voce).PerformClick()
-    End Sub
-
-    Private Shared Function NuovoFile(estensione As String) As String
-        Return System.IO.Path.Combine(System.IO.Path.GetTempPath(), Guid.NewGuid().ToString() & estensione)
+        If estensione Is Nothing Then Return Nothing
+        Dim righe = System.IO.File.ReadAllLines(percorso)
+        System.IO.File.Delete(percorso)
+        Return righe
     End Function
 
     <Fact>
@@ -51,22 +53,17 @@ Public Class Form1Tests
     <Fact>
     Public Sub SalvaDatiTxt()
         Dim f = Avvia()
-        Dim percorso = NuovoFile(".txt")
-        Salva(f, 0, percorso)
-        Dim testo = System.IO.File.ReadAllText(percorso)
-        Assert.Contains("Correzione adimensionale = 0,2", testo)
-        Assert.Contains("Diametro di testa corretto (mm) = 52,8", testo)
-        Assert.Contains("Diametro piede (mm) = 43,8", testo)
-        System.IO.File.Delete(percorso)
+        Dim righe = Salva(f, 0, ".txt")
+        Assert.Contains("Correzione adimensionale = 0,2", righe)
+        Assert.Contains("Diametro di testa corretto (mm) = 52,8", righe)
+        Assert.Contains("Diametro piede (mm) = 43,8", righe)
         f.Close()
     End Sub
 
     <Fact>
     Public Sub SalvaDisegnoDxf()
         Dim f = Avvia()
-        Dim percorso = NuovoFile(".dxf")
-        Salva(f, 1, percorso)
-        Dim righe = System.IO.File.ReadAllLines(percorso)
+        Dim righe = Salva(f, 1, ".dxf")
         Assert.Equal({"0", "SECTION", "2", "ENTITIES"}, righe.Take(4))
         Assert.Equal(20, righe.Count(Function(r) r = "LINE"))
         Assert.Equal(3, righe.Count(Function(r) r = "CIRCLE"))
@@ -75,7 +72,6 @@ Public Class Form1Tests
         ' The first point of the left flank, -1,8833... in mm, is cut to two digits after a dot.
         Assert.Equal("-1.88", righe(9))
         Assert.Equal("EOF", righe.Last())
-        System.IO.File.Delete(percorso)
         f.Close()
     End Sub
 
@@ -95,8 +91,8 @@ Public Class Form1Tests
     Public Sub SalvataggioAnnullatoNonScrive()
         Dim f = Avvia()
         ' Writing on after a cancel would open a StreamWriter on the empty file name and throw.
-        Assert.Null(Record.Exception(Sub() Salva(f, 0, Nothing)))
-        Assert.Null(Record.Exception(Sub() Salva(f, 1, Nothing)))
+        Assert.Null(Record.Exception(Sub() Salva(f, 0)))
+        Assert.Null(Record.Exception(Sub() Salva(f, 1)))
         f.Close()
     End Sub
 
