@@ -100,8 +100,7 @@ Public Class Form1Tests
     Public Sub HelpApreForm2()
         Dim f = Avvia()
         CType(f.MainMenuStrip.Items(1), ToolStripMenuItem).PerformClick()
-        Assert.Single(Application.OpenForms.OfType(Of Form2)())
-        Application.OpenForms.OfType(Of Form2)().Single().Close()
+        Assert.Single(Application.OpenForms.OfType(Of Form2)()).Close()
         f.Close()
     End Sub
 End Class
