@@ -102,6 +102,7 @@ Public Class Form1
         diampiede.Text = Math.Round(intpiede, 4)
 
         'calcolo delle coordinate del profilo ienitzialmente si definisce l'area di deisegno-----------------------------------------------------------
+        If disegno IsNot Nothing Then disegno.Dispose()
         disegno = Panel1.CreateGraphics
         ' The drawing is made once; nothing repaints it when the panel is invalidated.
         disegno.Clear(Color.White)
