@@ -8,7 +8,7 @@ Public Class Form1
     ''' <summary>
     ''' Recomputes every result field and the drawing, and refills coordsalv.
     ''' </summary>
-    Private Sub salva_Click(sender As Object, e As EventArgs) Handles calcola.Click
+    Private Sub calcola_Click(sender As Object, e As EventArgs) Handles calcola.Click
 
 
         ' This approximation is used in every formula, including the degree-to-radian conversions,
