@@ -18,7 +18,7 @@ Public Class Form1
         Dim coordeff(10, 2) As Double
 
 
-        Dim angolodeg, angpress, coordi_int, dbase, modul As Double
+        Dim angolodeg, angpress, dprimitivo, dbase, modul As Double
         Dim numdenti As Integer
         Dim priniriv, inttesta, primiint, iniprieff, intpiede, passinvol As Double
         Dim addendum, addcorr, dinteffnc, dinteffc As Double
@@ -37,17 +37,17 @@ Public Class Form1
         modul = modulo.Text
         ' Pitch diameter d = m z; with the defaults, 2 * 24 = 48 mm, and the base diameter is
         ' about 45.105 mm.
-        coordi_int = modul * numdenti
-        dbase = coordi_int * Math.Cos(angolodeg * pigreco / 180)
+        dprimitivo = modul * numdenti
+        dbase = dprimitivo * Math.Cos(angolodeg * pigreco / 180)
 
         ' The uncorrected tip is d + 2m and the shifted tip is d + 2m + 2mx; the defaults give 52
         ' mm and 52.8 mm.
-        priniriv = coordi_int + 2 * modul
-        inttesta = coordi_int + 2 * modul + 2 * modul * correzione.Text
+        priniriv = dprimitivo + 2 * modul
+        inttesta = dprimitivo + 2 * modul + 2 * modul * correzione.Text
 
         ' The root is d - 2.5m, also moved by 2mx; the defaults give 43 mm and 43.8 mm.
-        iniprieff = coordi_int - 2.5 * modul
-        intpiede = coordi_int - 2.5 * modul + 2 * modul * correzione.Text
+        iniprieff = dprimitivo - 2.5 * modul
+        intpiede = dprimitivo - 2.5 * modul + 2 * modul * correzione.Text
         'calcolo dello spessore corretto con formule inverse---------------------------------------------------------------------
         primiint = modul * (pigreco / 2)
         ' Shifted pitch thickness is m(pi/2 + 2x tan(alpha)); primiint is the x = 0 value. With
@@ -57,15 +57,15 @@ Public Class Form1
         addendum = modul
         ' dinteffnc uses the standard addendum m, and dinteffc uses the shifted addendum m(1 - x).
         ' The defaults give about 46.33 mm and 46.61 mm.
-        dinteffnc = Math.Sqrt(dbase * dbase + (coordi_int * Math.Sin(angolodeg * pigreco / 180) - addendum / Math.Sin(angolodeg * pigreco / 180)) ^ 2)
-        dinteffc = Math.Sqrt(dbase * dbase + (coordi_int * Math.Sin(angolodeg * pigreco / 180) - addcorr / Math.Sin(angolodeg * pigreco / 180)) ^ 2)
+        dinteffnc = Math.Sqrt(dbase * dbase + (dprimitivo * Math.Sin(angolodeg * pigreco / 180) - addendum / Math.Sin(angolodeg * pigreco / 180)) ^ 2)
+        dinteffc = Math.Sqrt(dbase * dbase + (dprimitivo * Math.Sin(angolodeg * pigreco / 180) - addcorr / Math.Sin(angolodeg * pigreco / 180)) ^ 2)
 
         ' Thickness at diameter D is (passinvol / d + inv(alpha) - inv(alpha_D)) * D, with
         ' cos(alpha_D) = dbase / D. Below dbase the ratio exceeds 1 and Math.Acos returns NaN;
         ' converting that NaN to Integer for drawing throws OverflowException.
-        angpressioni = Math.Acos((coordi_int * Math.Cos(angolodeg * pigreco / 180)) / inttesta)
+        angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / inttesta)
         angpresinvol = Math.Tan(angpressioni) - angpressioni
-        spessapp = (passinvol / coordi_int + angpress - angpresinvol) * inttesta
+        spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * inttesta
         ' Math.Round rounds half to even by default.
         spessapp = Math.Round(spessapp, 4)
         spestesta.Text = spessapp
@@ -73,18 +73,18 @@ Public Class Form1
 
         ' The ratio reduces to cos(alpha), so the involute terms cancel and spesprim is passinvol.
         ' The defaults (m 2, 20°, 24 teeth, x 0,2) give 3.4328.
-        angpressioni = Math.Acos((coordi_int * Math.Cos(angolodeg * pigreco / 180)) / coordi_int)
+        angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / dprimitivo)
         angpresinvol = Math.Tan(angpressioni) - angpressioni
-        spessapp = (passinvol / coordi_int + angpress - angpresinvol) * coordi_int
+        spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * dprimitivo
         spessapp = Math.Round(spessapp, 4)
         spesprim.Text = spessapp
 
-        diametro2.Text = coordi_int
+        diametro2.Text = dprimitivo
 
 
-        angpressioni = Math.Acos((coordi_int * Math.Cos(angolodeg * pigreco / 180)) / dinteffc)
+        angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / dinteffc)
         angpresinvol = Math.Tan(angpressioni) - angpressioni
-        spessapp = (passinvol / coordi_int + angpress - angpresinvol) * dinteffc
+        spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * dinteffc
         spessapp = Math.Round(spessapp, 4)
         spesint.Text = spessapp
         dinteff.Text = Math.Round(dinteffc, 4)
@@ -92,9 +92,9 @@ Public Class Form1
 
         ' The ratio is the same expression divided by itself, so it is exactly 1 and the angle is
         ' 0.
-        angpressioni = Math.Acos((coordi_int * Math.Cos(angolodeg * pigreco / 180)) / dbase)
+        angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / dbase)
         angpresinvol = Math.Tan(angpressioni) - angpressioni
-        spessapp = (passinvol / coordi_int + angpress - angpresinvol) * dbase
+        spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * dbase
         spessapp = Math.Round(spessapp, 4)
         spesbase.Text = spessapp
         diambase.Text = Math.Round(dbase, 4)
@@ -111,18 +111,18 @@ Public Class Form1
         ' Pixels per mm, chosen so the uncorrected pitch thickness spans 120 px. With m = 2 this
         ' is 120 / 3.14159, about 38.2.
         Dim ridisc As Double = 120 / primiint
-        ' Exactly 1 makes addcorr zero, so dinteffc equals coordi_int and the slope in the general
+        ' Exactly 1 makes addcorr zero, so dinteffc equals dprimitivo and the slope in the general
         ' branch would be 0/0. This branch instead repeats the point at dinteffc on y = 160. The
         ' text is converted to Double for the comparison, so only an exact 1 takes this branch.
         If correzione.Text <> 1 Then
             For ciclo = 0 To 4
-                ' Five diameters run from dinteffc up to one step short of coordi_int. The pitch
+                ' Five diameters run from dinteffc up to one step short of dprimitivo. The pitch
                 ' point itself is index 5 from the next loop, so indices 0 to 10 are each filled
                 ' once.
-                modulospessore = ((coordi_int - dinteffc) / (5) * ciclo) + dinteffc
-                angpressioni = Math.Acos((coordi_int * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
+                modulospessore = ((dprimitivo - dinteffc) / (5) * ciclo) + dinteffc
+                angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
                 angpresinvol = Math.Tan(angpressioni) - angpressioni
-                spessapp = (passinvol / coordi_int + angpress - angpresinvol) * modulospessore
+                spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * modulospessore
                 ' The flanks are mirrored about x = 200. coordsalv keeps the same points in mm
                 ' with the gear centre at the origin: x = ±thickness/2 and y = radius D/2.
                 coord(i, 0) = (200 - ridisc * (spessapp / 2))
@@ -131,8 +131,8 @@ Public Class Form1
                 coordsalv(i, 1) = spessapp / 2
                 ' The mapping reduces to y = 160 - ridisc * (D - d) / 2, so mq is always -0.5 *
                 ' ridisc. The pitch circle sits at y = 160 and larger radii go up the screen.
-                xqpi = 160 + (0.5 * ridisc) * (coordi_int - dinteffc)
-                mq = (160 - xqpi) / (coordi_int - dinteffc)
+                xqpi = 160 + (0.5 * ridisc) * (dprimitivo - dinteffc)
+                mq = (160 - xqpi) / (dprimitivo - dinteffc)
                 nq = xqpi - mq * dinteffc
                 coord(i, 2) = mq * (modulospessore) + nq
                 coordsalv(i, 2) = modulospessore / 2
@@ -141,9 +141,9 @@ Public Class Form1
         Else
             For ciclo = 0 To 4
                 modulospessore = dinteffc
-                angpressioni = Math.Acos((coordi_int * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
+                angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
                 angpresinvol = Math.Tan(angpressioni) - angpressioni
-                spessapp = (passinvol / coordi_int + angpress - angpresinvol) * modulospessore
+                spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * modulospessore
                 coord(i, 0) = (200 - ridisc * (spessapp / 2))
                 coordsalv(i, 0) = -spessapp / 2
                 coord(i, 1) = (200 + (ridisc * (spessapp / 2)))
@@ -154,21 +154,21 @@ Public Class Form1
             Next ciclo
         End If
 
-        ' Exactly -1 makes inttesta equal coordi_int, so the slope in the general branch would
+        ' Exactly -1 makes inttesta equal dprimitivo, so the slope in the general branch would
         ' divide by zero. This branch puts all six points at inttesta on y = 160.
         If correzione.Text <> -1 Then
             For ciclo = 0 To 5
-                modulospessore = ((inttesta - coordi_int) / (5) * ciclo) + coordi_int
-                angpressioni = Math.Acos((coordi_int * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
+                modulospessore = ((inttesta - dprimitivo) / (5) * ciclo) + dprimitivo
+                angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
                 angpresinvol = Math.Tan(angpressioni) - angpressioni
-                spessapp = (passinvol / coordi_int + angpress - angpresinvol) * modulospessore
+                spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * modulospessore
                 coord(i, 0) = (200 - ridisc * (spessapp / 2))
                 coordsalv(i, 0) = -spessapp / 2
                 coord(i, 1) = (200 + (ridisc * (spessapp / 2)))
                 coordsalv(i, 1) = spessapp / 2
-                xqpe = 160 - (0.5 * ridisc) * (inttesta - coordi_int)
-                mq = (xqpe - 160) / (inttesta - coordi_int)
-                nq = 160 - mq * coordi_int
+                xqpe = 160 - (0.5 * ridisc) * (inttesta - dprimitivo)
+                mq = (xqpe - 160) / (inttesta - dprimitivo)
+                nq = 160 - mq * dprimitivo
                 coord(i, 2) = mq * (modulospessore) + nq
                 coordsalv(i, 2) = modulospessore / 2
                 i = i + 1
@@ -176,9 +176,9 @@ Public Class Form1
         Else
             For ciclo = 0 To 5
                 modulospessore = inttesta
-                angpressioni = Math.Acos((coordi_int * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
+                angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
                 angpresinvol = Math.Tan(angpressioni) - angpressioni
-                spessapp = (passinvol / coordi_int + angpress - angpresinvol) * modulospessore
+                spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * modulospessore
                 coord(i, 0) = (200 - ridisc * (spessapp / 2))
                 coordsalv(i, 0) = -spessapp / 2
                 coord(i, 1) = (200 + (ridisc * (spessapp / 2)))
@@ -221,15 +221,15 @@ Public Class Form1
         ' touches the tip point coord(10, 2). The 360° sweep draws the whole circle.
         disegno.DrawArc(System.Drawing.Pens.Red, pos1x, pos1y, raggio, raggio, 180, 360)
 
-        pos1x = 200 - ridisc * (coordi_int / 2)
+        pos1x = 200 - ridisc * (dprimitivo / 2)
         pos1y = coord(5, 2)
-        raggio = ridisc * coordi_int
+        raggio = ridisc * dprimitivo
         disegno.DrawArc(System.Drawing.Pens.Red, pos1x, pos1y, raggio, raggio, 180, 360)
 
         pos1x = 200 - ridisc * (intpiede / 2)
         ' No profile point lies on the root circle, so its top is computed with the same y
         ' mapping.
-        pos1y = 160 + (0.5 * ridisc) * (coordi_int - intpiede)
+        pos1y = 160 + (0.5 * ridisc) * (dprimitivo - intpiede)
         raggio = ridisc * intpiede
         disegno.DrawArc(System.Drawing.Pens.Red, pos1x, pos1y, raggio, raggio, 180, 360)
         ' disegno il profilo non corretto-----------------------------------------------------------------------------------------------------------------------------
@@ -237,29 +237,29 @@ Public Class Form1
         ' This is the reference profile without shift, drawn in black. It is not stored in
         ' coordsalv, so it is never exported.
         For ciclo = 0 To 4
-            modulospessore = ((coordi_int - dinteffnc) / (5) * ciclo) + dinteffnc
-            angpressioni = Math.Acos((coordi_int * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
+            modulospessore = ((dprimitivo - dinteffnc) / (5) * ciclo) + dinteffnc
+            angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
             angpresinvol = Math.Tan(angpressioni) - angpressioni
-            spesseff = (primiint / coordi_int + angpress - angpresinvol) * modulospessore
+            spesseff = (primiint / dprimitivo + angpress - angpresinvol) * modulospessore
             coordeff(i, 0) = (200 - ridisc * (spesseff / 2))
             coordeff(i, 1) = (200 + (ridisc * (spesseff / 2)))
-            xqpi = 160 + (0.5 * ridisc) * (coordi_int - dinteffnc)
-            mq = (160 - xqpi) / (coordi_int - dinteffnc)
+            xqpi = 160 + (0.5 * ridisc) * (dprimitivo - dinteffnc)
+            mq = (160 - xqpi) / (dprimitivo - dinteffnc)
             nq = xqpi - mq * dinteffnc
             coordeff(i, 2) = mq * (modulospessore) + nq
             i = i + 1
         Next ciclo
 
         For ciclo = 0 To 5
-            modulospessore = ((priniriv - coordi_int) / (5) * ciclo) + coordi_int
-            angpressioni = Math.Acos((coordi_int * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
+            modulospessore = ((priniriv - dprimitivo) / (5) * ciclo) + dprimitivo
+            angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
             angpresinvol = Math.Tan(angpressioni) - angpressioni
-            spesseff = (primiint / coordi_int + angpress - angpresinvol) * modulospessore
+            spesseff = (primiint / dprimitivo + angpress - angpresinvol) * modulospessore
             coordeff(i, 0) = (200 - ridisc * (spesseff / 2))
             coordeff(i, 1) = (200 + (ridisc * (spesseff / 2)))
-            xqpe = 160 - (0.5 * ridisc) * (priniriv - coordi_int)
-            mq = (xqpe - 160) / (priniriv - coordi_int)
-            nq = 160 - mq * coordi_int
+            xqpe = 160 - (0.5 * ridisc) * (priniriv - dprimitivo)
+            mq = (xqpe - 160) / (priniriv - dprimitivo)
+            nq = 160 - mq * dprimitivo
             coordeff(i, 2) = mq * (modulospessore) + nq
             i = i + 1
         Next ciclo
