@@ -20,7 +20,7 @@ Public Class Form1
 
         Dim angolodeg, angpress, dprimitivo, dbase, modul As Double
         Dim numdenti As Integer
-        Dim priniriv, inttesta, primiint, iniprieff, intpiede, passinvol As Double
+        Dim dtestanc, dtestac, spesprimnc, dpiedenc, dpiedec, spesprimc As Double
         Dim addendum, addcorr, dinteffnc, dinteffc As Double
         Dim angpressioni, angpresinvol, spessapp, spesseff, modulospessore As Double
         Dim xqpi, xqpe, mq, nq As Double
@@ -42,17 +42,17 @@ Public Class Form1
 
         ' The uncorrected tip is d + 2m and the shifted tip is d + 2m + 2mx; the defaults give 52
         ' mm and 52.8 mm.
-        priniriv = dprimitivo + 2 * modul
-        inttesta = dprimitivo + 2 * modul + 2 * modul * correzione.Text
+        dtestanc = dprimitivo + 2 * modul
+        dtestac = dprimitivo + 2 * modul + 2 * modul * correzione.Text
 
         ' The root is d - 2.5m, also moved by 2mx; the defaults give 43 mm and 43.8 mm.
-        iniprieff = dprimitivo - 2.5 * modul
-        intpiede = dprimitivo - 2.5 * modul + 2 * modul * correzione.Text
+        dpiedenc = dprimitivo - 2.5 * modul
+        dpiedec = dprimitivo - 2.5 * modul + 2 * modul * correzione.Text
         'calcolo dello spessore corretto con formule inverse---------------------------------------------------------------------
-        primiint = modul * (pigreco / 2)
-        ' Shifted pitch thickness is m(pi/2 + 2x tan(alpha)); primiint is the x = 0 value. With
+        spesprimnc = modul * (pigreco / 2)
+        ' Shifted pitch thickness is m(pi/2 + 2x tan(alpha)); spesprimnc is the x = 0 value. With
         ' the defaults, 2 * (1.570795 + 0.145588) = 3.4328.
-        passinvol = modul * (pigreco / 2 + 2 * correzione.Text * Math.Tan(angolodeg * pigreco / 180))
+        spesprimc = modul * (pigreco / 2 + 2 * correzione.Text * Math.Tan(angolodeg * pigreco / 180))
         addcorr = modul * (1 - correzione.Text)
         addendum = modul
         ' dinteffnc uses the standard addendum m, and dinteffc uses the shifted addendum m(1 - x).
@@ -60,22 +60,22 @@ Public Class Form1
         dinteffnc = Math.Sqrt(dbase * dbase + (dprimitivo * Math.Sin(angolodeg * pigreco / 180) - addendum / Math.Sin(angolodeg * pigreco / 180)) ^ 2)
         dinteffc = Math.Sqrt(dbase * dbase + (dprimitivo * Math.Sin(angolodeg * pigreco / 180) - addcorr / Math.Sin(angolodeg * pigreco / 180)) ^ 2)
 
-        ' Thickness at diameter D is (passinvol / d + inv(alpha) - inv(alpha_D)) * D, with
+        ' Thickness at diameter D is (spesprimc / d + inv(alpha) - inv(alpha_D)) * D, with
         ' cos(alpha_D) = dbase / D. Below dbase the ratio exceeds 1 and Math.Acos returns NaN;
         ' converting that NaN to Integer for drawing throws OverflowException.
-        angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / inttesta)
+        angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / dtestac)
         angpresinvol = Math.Tan(angpressioni) - angpressioni
-        spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * inttesta
+        spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * dtestac
         ' Math.Round rounds half to even by default.
         spessapp = Math.Round(spessapp, 4)
         spestesta.Text = spessapp
-        diamtesta.Text = Math.Round(inttesta, 4)
+        diamtesta.Text = Math.Round(dtestac, 4)
 
-        ' The ratio reduces to cos(alpha), so the involute terms cancel and spesprim is passinvol.
+        ' The ratio reduces to cos(alpha), so the involute terms cancel and spesprim is spesprimc.
         ' The defaults (m 2, 20°, 24 teeth, x 0,2) give 3.4328.
         angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / dprimitivo)
         angpresinvol = Math.Tan(angpressioni) - angpressioni
-        spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * dprimitivo
+        spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * dprimitivo
         spessapp = Math.Round(spessapp, 4)
         spesprim.Text = spessapp
 
@@ -84,7 +84,7 @@ Public Class Form1
 
         angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / dinteffc)
         angpresinvol = Math.Tan(angpressioni) - angpressioni
-        spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * dinteffc
+        spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * dinteffc
         spessapp = Math.Round(spessapp, 4)
         spesint.Text = spessapp
         dinteff.Text = Math.Round(dinteffc, 4)
@@ -94,12 +94,12 @@ Public Class Form1
         ' 0.
         angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / dbase)
         angpresinvol = Math.Tan(angpressioni) - angpressioni
-        spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * dbase
+        spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * dbase
         spessapp = Math.Round(spessapp, 4)
         spesbase.Text = spessapp
         diambase.Text = Math.Round(dbase, 4)
 
-        diampiede.Text = Math.Round(intpiede, 4)
+        diampiede.Text = Math.Round(dpiedec, 4)
 
         'calcolo delle coordinate del profilo ienitzialmente si definisce l'area di deisegno-----------------------------------------------------------
         If disegno IsNot Nothing Then disegno.Dispose()
@@ -110,7 +110,7 @@ Public Class Form1
         i = 0
         ' Pixels per mm, chosen so the uncorrected pitch thickness spans 120 px. With m = 2 this
         ' is 120 / 3.14159, about 38.2.
-        Dim ridisc As Double = 120 / primiint
+        Dim ridisc As Double = 120 / spesprimnc
         ' Exactly 1 makes addcorr zero, so dinteffc equals dprimitivo and the slope in the general
         ' branch would be 0/0. This branch instead repeats the point at dinteffc on y = 160. The
         ' text is converted to Double for the comparison, so only an exact 1 takes this branch.
@@ -122,7 +122,7 @@ Public Class Form1
                 modulospessore = ((dprimitivo - dinteffc) / (5) * ciclo) + dinteffc
                 angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
                 angpresinvol = Math.Tan(angpressioni) - angpressioni
-                spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * modulospessore
+                spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * modulospessore
                 ' The flanks are mirrored about x = 200. coordsalv keeps the same points in mm
                 ' with the gear centre at the origin: x = ±thickness/2 and y = radius D/2.
                 coord(i, 0) = (200 - ridisc * (spessapp / 2))
@@ -143,7 +143,7 @@ Public Class Form1
                 modulospessore = dinteffc
                 angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
                 angpresinvol = Math.Tan(angpressioni) - angpressioni
-                spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * modulospessore
+                spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * modulospessore
                 coord(i, 0) = (200 - ridisc * (spessapp / 2))
                 coordsalv(i, 0) = -spessapp / 2
                 coord(i, 1) = (200 + (ridisc * (spessapp / 2)))
@@ -154,20 +154,20 @@ Public Class Form1
             Next ciclo
         End If
 
-        ' Exactly -1 makes inttesta equal dprimitivo, so the slope in the general branch would
-        ' divide by zero. This branch puts all six points at inttesta on y = 160.
+        ' Exactly -1 makes dtestac equal dprimitivo, so the slope in the general branch would
+        ' divide by zero. This branch puts all six points at dtestac on y = 160.
         If correzione.Text <> -1 Then
             For ciclo = 0 To 5
-                modulospessore = ((inttesta - dprimitivo) / (5) * ciclo) + dprimitivo
+                modulospessore = ((dtestac - dprimitivo) / (5) * ciclo) + dprimitivo
                 angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
                 angpresinvol = Math.Tan(angpressioni) - angpressioni
-                spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * modulospessore
+                spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * modulospessore
                 coord(i, 0) = (200 - ridisc * (spessapp / 2))
                 coordsalv(i, 0) = -spessapp / 2
                 coord(i, 1) = (200 + (ridisc * (spessapp / 2)))
                 coordsalv(i, 1) = spessapp / 2
-                xqpe = 160 - (0.5 * ridisc) * (inttesta - dprimitivo)
-                mq = (xqpe - 160) / (inttesta - dprimitivo)
+                xqpe = 160 - (0.5 * ridisc) * (dtestac - dprimitivo)
+                mq = (xqpe - 160) / (dtestac - dprimitivo)
                 nq = 160 - mq * dprimitivo
                 coord(i, 2) = mq * (modulospessore) + nq
                 coordsalv(i, 2) = modulospessore / 2
@@ -175,10 +175,10 @@ Public Class Form1
             Next ciclo
         Else
             For ciclo = 0 To 5
-                modulospessore = inttesta
+                modulospessore = dtestac
                 angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
                 angpresinvol = Math.Tan(angpressioni) - angpressioni
-                spessapp = (passinvol / dprimitivo + angpress - angpresinvol) * modulospessore
+                spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * modulospessore
                 coord(i, 0) = (200 - ridisc * (spessapp / 2))
                 coordsalv(i, 0) = -spessapp / 2
                 coord(i, 1) = (200 + (ridisc * (spessapp / 2)))
@@ -214,9 +214,9 @@ Public Class Form1
         Loop
 
         Dim raggio As Integer
-        pos1x = 200 - ridisc * (inttesta / 2)
+        pos1x = 200 - ridisc * (dtestac / 2)
         pos1y = coord(10, 2)
-        raggio = ridisc * inttesta
+        raggio = ridisc * dtestac
         ' DrawArc takes the top-left corner of the bounding box, so the top of the tip circle
         ' touches the tip point coord(10, 2). The 360° sweep draws the whole circle.
         disegno.DrawArc(System.Drawing.Pens.Red, pos1x, pos1y, raggio, raggio, 180, 360)
@@ -226,11 +226,11 @@ Public Class Form1
         raggio = ridisc * dprimitivo
         disegno.DrawArc(System.Drawing.Pens.Red, pos1x, pos1y, raggio, raggio, 180, 360)
 
-        pos1x = 200 - ridisc * (intpiede / 2)
+        pos1x = 200 - ridisc * (dpiedec / 2)
         ' No profile point lies on the root circle, so its top is computed with the same y
         ' mapping.
-        pos1y = 160 + (0.5 * ridisc) * (dprimitivo - intpiede)
-        raggio = ridisc * intpiede
+        pos1y = 160 + (0.5 * ridisc) * (dprimitivo - dpiedec)
+        raggio = ridisc * dpiedec
         disegno.DrawArc(System.Drawing.Pens.Red, pos1x, pos1y, raggio, raggio, 180, 360)
         ' disegno il profilo non corretto-----------------------------------------------------------------------------------------------------------------------------
         i = 0
@@ -240,7 +240,7 @@ Public Class Form1
             modulospessore = ((dprimitivo - dinteffnc) / (5) * ciclo) + dinteffnc
             angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
             angpresinvol = Math.Tan(angpressioni) - angpressioni
-            spesseff = (primiint / dprimitivo + angpress - angpresinvol) * modulospessore
+            spesseff = (spesprimnc / dprimitivo + angpress - angpresinvol) * modulospessore
             coordeff(i, 0) = (200 - ridisc * (spesseff / 2))
             coordeff(i, 1) = (200 + (ridisc * (spesseff / 2)))
             xqpi = 160 + (0.5 * ridisc) * (dprimitivo - dinteffnc)
@@ -251,14 +251,14 @@ Public Class Form1
         Next ciclo
 
         For ciclo = 0 To 5
-            modulospessore = ((priniriv - dprimitivo) / (5) * ciclo) + dprimitivo
+            modulospessore = ((dtestanc - dprimitivo) / (5) * ciclo) + dprimitivo
             angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
             angpresinvol = Math.Tan(angpressioni) - angpressioni
-            spesseff = (primiint / dprimitivo + angpress - angpresinvol) * modulospessore
+            spesseff = (spesprimnc / dprimitivo + angpress - angpresinvol) * modulospessore
             coordeff(i, 0) = (200 - ridisc * (spesseff / 2))
             coordeff(i, 1) = (200 + (ridisc * (spesseff / 2)))
-            xqpe = 160 - (0.5 * ridisc) * (priniriv - dprimitivo)
-            mq = (xqpe - 160) / (priniriv - dprimitivo)
+            xqpe = 160 - (0.5 * ridisc) * (dtestanc - dprimitivo)
+            mq = (xqpe - 160) / (dtestanc - dprimitivo)
             nq = 160 - mq * dprimitivo
             coordeff(i, 2) = mq * (modulospessore) + nq
             i = i + 1
