@@ -22,7 +22,7 @@ Public Class Form1
         Dim numdenti As Integer
         Dim dtestanc, dtestac, spesprimnc, dpiedenc, dpiedec, spesprimc As Double
         Dim addendum, addcorr, dinteffnc, dinteffc As Double
-        Dim angpressioni, angpresinvol, spessapp, spesseff, modulospessore As Double
+        Dim angpressioni, angpresinvol, spessapp, spesseff, dspessore As Double
         Dim xqpi, xqpe, mq, nq As Double
         Dim ciclo As Integer
         Dim i As Integer
@@ -119,10 +119,10 @@ Public Class Form1
                 ' Five diameters run from dinteffc up to one step short of dprimitivo. The pitch
                 ' point itself is index 5 from the next loop, so indices 0 to 10 are each filled
                 ' once.
-                modulospessore = ((dprimitivo - dinteffc) / (5) * ciclo) + dinteffc
-                angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
+                dspessore = ((dprimitivo - dinteffc) / (5) * ciclo) + dinteffc
+                angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / dspessore)
                 angpresinvol = Math.Tan(angpressioni) - angpressioni
-                spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * modulospessore
+                spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * dspessore
                 ' The flanks are mirrored about x = 200. coordsalv keeps the same points in mm
                 ' with the gear centre at the origin: x = ±thickness/2 and y = radius D/2.
                 coord(i, 0) = (200 - ridisc * (spessapp / 2))
@@ -134,22 +134,22 @@ Public Class Form1
                 xqpi = 160 + (0.5 * ridisc) * (dprimitivo - dinteffc)
                 mq = (160 - xqpi) / (dprimitivo - dinteffc)
                 nq = xqpi - mq * dinteffc
-                coord(i, 2) = mq * (modulospessore) + nq
-                coordsalv(i, 2) = modulospessore / 2
+                coord(i, 2) = mq * (dspessore) + nq
+                coordsalv(i, 2) = dspessore / 2
                 i = i + 1
             Next ciclo
         Else
             For ciclo = 0 To 4
-                modulospessore = dinteffc
-                angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
+                dspessore = dinteffc
+                angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / dspessore)
                 angpresinvol = Math.Tan(angpressioni) - angpressioni
-                spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * modulospessore
+                spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * dspessore
                 coord(i, 0) = (200 - ridisc * (spessapp / 2))
                 coordsalv(i, 0) = -spessapp / 2
                 coord(i, 1) = (200 + (ridisc * (spessapp / 2)))
                 coordsalv(i, 1) = spessapp / 2
                 coord(i, 2) = 160
-                coordsalv(i, 2) = modulospessore / 2
+                coordsalv(i, 2) = dspessore / 2
                 i = i + 1
             Next ciclo
         End If
@@ -158,10 +158,10 @@ Public Class Form1
         ' divide by zero. This branch puts all six points at dtestac on y = 160.
         If correzione.Text <> -1 Then
             For ciclo = 0 To 5
-                modulospessore = ((dtestac - dprimitivo) / (5) * ciclo) + dprimitivo
-                angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
+                dspessore = ((dtestac - dprimitivo) / (5) * ciclo) + dprimitivo
+                angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / dspessore)
                 angpresinvol = Math.Tan(angpressioni) - angpressioni
-                spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * modulospessore
+                spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * dspessore
                 coord(i, 0) = (200 - ridisc * (spessapp / 2))
                 coordsalv(i, 0) = -spessapp / 2
                 coord(i, 1) = (200 + (ridisc * (spessapp / 2)))
@@ -169,22 +169,22 @@ Public Class Form1
                 xqpe = 160 - (0.5 * ridisc) * (dtestac - dprimitivo)
                 mq = (xqpe - 160) / (dtestac - dprimitivo)
                 nq = 160 - mq * dprimitivo
-                coord(i, 2) = mq * (modulospessore) + nq
-                coordsalv(i, 2) = modulospessore / 2
+                coord(i, 2) = mq * (dspessore) + nq
+                coordsalv(i, 2) = dspessore / 2
                 i = i + 1
             Next ciclo
         Else
             For ciclo = 0 To 5
-                modulospessore = dtestac
-                angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
+                dspessore = dtestac
+                angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / dspessore)
                 angpresinvol = Math.Tan(angpressioni) - angpressioni
-                spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * modulospessore
+                spessapp = (spesprimc / dprimitivo + angpress - angpresinvol) * dspessore
                 coord(i, 0) = (200 - ridisc * (spessapp / 2))
                 coordsalv(i, 0) = -spessapp / 2
                 coord(i, 1) = (200 + (ridisc * (spessapp / 2)))
                 coordsalv(i, 1) = spessapp / 2
                 coord(i, 2) = 160
-                coordsalv(i, 2) = modulospessore / 2
+                coordsalv(i, 2) = dspessore / 2
                 i = i + 1
             Next ciclo
         End If
@@ -237,30 +237,30 @@ Public Class Form1
         ' This is the reference profile without shift, drawn in black. It is not stored in
         ' coordsalv, so it is never exported.
         For ciclo = 0 To 4
-            modulospessore = ((dprimitivo - dinteffnc) / (5) * ciclo) + dinteffnc
-            angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
+            dspessore = ((dprimitivo - dinteffnc) / (5) * ciclo) + dinteffnc
+            angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / dspessore)
             angpresinvol = Math.Tan(angpressioni) - angpressioni
-            spesseff = (spesprimnc / dprimitivo + angpress - angpresinvol) * modulospessore
+            spesseff = (spesprimnc / dprimitivo + angpress - angpresinvol) * dspessore
             coordeff(i, 0) = (200 - ridisc * (spesseff / 2))
             coordeff(i, 1) = (200 + (ridisc * (spesseff / 2)))
             xqpi = 160 + (0.5 * ridisc) * (dprimitivo - dinteffnc)
             mq = (160 - xqpi) / (dprimitivo - dinteffnc)
             nq = xqpi - mq * dinteffnc
-            coordeff(i, 2) = mq * (modulospessore) + nq
+            coordeff(i, 2) = mq * (dspessore) + nq
             i = i + 1
         Next ciclo
 
         For ciclo = 0 To 5
-            modulospessore = ((dtestanc - dprimitivo) / (5) * ciclo) + dprimitivo
-            angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / modulospessore)
+            dspessore = ((dtestanc - dprimitivo) / (5) * ciclo) + dprimitivo
+            angpressioni = Math.Acos((dprimitivo * Math.Cos(angolodeg * pigreco / 180)) / dspessore)
             angpresinvol = Math.Tan(angpressioni) - angpressioni
-            spesseff = (spesprimnc / dprimitivo + angpress - angpresinvol) * modulospessore
+            spesseff = (spesprimnc / dprimitivo + angpress - angpresinvol) * dspessore
             coordeff(i, 0) = (200 - ridisc * (spesseff / 2))
             coordeff(i, 1) = (200 + (ridisc * (spesseff / 2)))
             xqpe = 160 - (0.5 * ridisc) * (dtestanc - dprimitivo)
             mq = (xqpe - 160) / (dtestanc - dprimitivo)
             nq = 160 - mq * dprimitivo
-            coordeff(i, 2) = mq * (modulospessore) + nq
+            coordeff(i, 2) = mq * (dspessore) + nq
             i = i + 1
         Next ciclo
 
